@@ -230,9 +230,10 @@ Public Class MainForm
                 ' The dividend is quotient times divisor, e.g. 4 * 7 = 28, so 28 ÷ 7 has a whole
                 ' answer.
                 TextBoxNumber1.Text = CStr(rand(bits) * TextBoxNumber2.Text)
-                ' With bits = 1 the dividend is redrawn while it is 100 or more.
+                ' While the dividend has too many digits, e.g. 100 or more with bits = 1, it is
+                ' redrawn with a quotient of 1 to 9, so the loop can end for every bits value.
                 While TextBoxNumber1.Text >= 10 ^ (bits + 1)
-                    TextBoxNumber1.Text = CStr(rand(bits) * TextBoxNumber2.Text)
+                    TextBoxNumber1.Text = CStr(rand(0) * TextBoxNumber2.Text)
                 End While
         End Select
 
