@@ -30,7 +30,6 @@ Module Kernel32
             Dim parser As New IniParser.FileIniDataParser()
             Dim data As New IniParser.Model.IniData()
             If System.IO.File.Exists(lpFileName) Then data = parser.ReadFile(lpFileName, System.Text.Encoding.Default)
-            data.Sections.AddSection(lpApplicationName)
             data(lpApplicationName)(lpKeyName) = lpString
             parser.WriteFile(lpFileName, data, System.Text.Encoding.Default)
             Return 1
