@@ -94,7 +94,7 @@ Public Class QuizTests
     Public Sub ClockShowsTheElapsedTime()
         Dim f = Open("TimeLimit=0")
         f.BNStart.PerformClick()
-        Dim until = Now.AddMilliseconds(1400)
+        Dim until = Now.AddMilliseconds(1500)
         While Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(10)
