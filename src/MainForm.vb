@@ -64,7 +64,7 @@ Public Class MainForm
         labelDoCount.Text = CStr(doCount)
         LabelLevelCount.Text = CStr(allCount - doCount)
         ' Example: 2 right out of 3 done gives 66.67 %.
-        LabelRightRate.Text = Format(rightCount / doCount * 100, "#.##") + " %"
+        LabelRightRate.Text = Format(rightCount / doCount * 100, "0.##") + " %"
         ' The next problem is dealt before the end check, so a new one shows even after the last
         ' answer.
         genTest()
@@ -384,9 +384,9 @@ Public Class MainForm
         ' The designer sets a 1000 ms interval, so sec counts seconds.
         sec += 1
         Dim h, m, s As Integer
-        m = CInt(Int(sec / 60))
-        h = CInt(Int((sec - m * 60) / 60))
-        s = sec - m * 60 - h * 360
+        m = CInt(Int(sec / 60)) Mod 60
+        h = CInt(Int((sec - m * 60) / 3600))
+        s = sec - m * 60 - h * 3600
         Labeltime.Text = Format(h, "00") + ":" + Format(m, "00") + ":" + Format(s, "00")
         ' times is in minutes, e.g. 60 ends the session after 3600 ticks.
         If (timelimit > 0) And ((sec / 60) >= times) Then
@@ -418,14 +418,14 @@ Public Class MainForm
         TimerTest.Stop()
 
         Dim h, m, s As Integer
-        m = CInt(Int(sec / 60))
-        h = CInt(Int((sec - m * 60) / 60))
-        s = sec - m * 60 - h * 360
+        m = CInt(Int(sec / 60)) Mod 60
+        h = CInt(Int((sec - m * 60) / 3600))
+        s = sec - m * 60 - h * 3600
         FileWrite("---------------------")
         FileWrite("共做了:" + CStr(doCount) + "题")
         FileWrite("做对:" + CStr(rightCount) + "题")
         ' Guarded so the rate is not computed when no problem was done.
-        If doCount > 0 Then FileWrite("正确率:" + Format(rightCount / doCount * 100, "#.##") + " %")
+        If doCount > 0 Then FileWrite("正确率:" + Format(rightCount / doCount * 100, "0.##") + " %")
         FileWrite("用时:" + Format(h, "00") + ":" + Format(m, "00") + ":" + Format(s, "00"))
         FileWrite("" + vbCr + "---------------------------------------")
 
