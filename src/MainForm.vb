@@ -117,7 +117,7 @@ Public Class MainForm
 
     Sub loadIni()
         Dim tmp, options As String
-        Dim arrOption() As Object
+        Dim arrOption() As String
         Dim cnt As Integer
 
         tmp = ReadINI("profile", "maxBits", "0")
@@ -275,9 +275,9 @@ Public Class MainForm
     ''' returned. A value equal to the default is written back so the key exists in the file.
     ''' </summary>
     Function ReadINI(ByVal profile As String, ByVal key As String, ByVal defvalue As String) As String
-        Dim inipos As Object = My.Application.Info.DirectoryPath & "\config.ini"
+        Dim inipos As String = My.Application.Info.DirectoryPath & "\config.ini"
         Try
-            Dim myFile As New System.IO.FileInfo(CStr(inipos))
+            Dim myFile As New FileInfo(inipos)
 
             If Not myFile.Exists Then
                 WriteINI(profile, key, defvalue)
@@ -290,11 +290,11 @@ Public Class MainForm
             value = New String(" ", 500)
             Dim res As Integer
 
-            res = GetPrivateProfileString(profile, key, defvalue, value, 500, CStr(inipos))
-            Dim f As Object
+            res = GetPrivateProfileString(profile, key, defvalue, value, 500, inipos)
+            Dim f As String
             f = Strings.Left(value, res)
             If f = defvalue Then WriteINI(profile, key, defvalue)
-            ReadINI = CStr(f)
+            ReadINI = f
         Catch ex As Exception
             WriteINI(profile, key, defvalue)
             ReadINI = defvalue
@@ -302,7 +302,7 @@ Public Class MainForm
     End Function
 
     Sub WriteINI(ByVal profile As String, ByVal key As String, ByVal value As String)
-        Dim inipos As Object = My.Application.Info.DirectoryPath & "\config.ini"
+        Dim inipos As String = My.Application.Info.DirectoryPath & "\config.ini"
 
         Try
 
@@ -313,9 +313,9 @@ Public Class MainForm
 
             End If
 
-            Dim res As Object
+            Dim res As Integer
 
-            res = WritePrivateProfileString(profile, key, value, CStr(inipos))
+            res = WritePrivateProfileString(profile, key, value, inipos)
 
             If res = 0 Then
                 MsgBox("错误：" & Err.Number & vbCrLf & Err.Description, MsgBoxStyle.Critical, "写入INI文件错误")
@@ -326,11 +326,11 @@ Public Class MainForm
     End Sub
 
     Public Shared Function FileRead() As String
-        Dim rpt_log As Object = My.Application.Info.DirectoryPath & "\report\rpt.txt"
+        Dim rpt_log As String = My.Application.Info.DirectoryPath & "\report\rpt.txt"
         Try
 
-            If Dir(CStr(rpt_log)) <> "" Then
-                Dim infile As FileStream = File.Open(CStr(rpt_log), FileMode.Open)
+            If Dir(rpt_log) <> "" Then
+                Dim infile As FileStream = File.Open(rpt_log, FileMode.Open)
                 Dim bits(infile.Length - 1) As Byte
                 infile.Read(bits, 0, CInt(infile.Length))
                 Dim enc As System.Text.Encoding
@@ -338,9 +338,8 @@ Public Class MainForm
                 FileRead = enc.GetChars(bits)
                 infile.Close()
             Else
-                Dim createPath As FileInfo = New FileInfo(CStr(rpt_log))
-                Dim dpath As Object = createPath.Directory
-                MkDir(dpath.ToString)
+                Dim createPath As FileInfo = New FileInfo(rpt_log)
+                MkDir(createPath.Directory.ToString)
                 FileRead = ""
             End If
 
@@ -355,21 +354,19 @@ Public Class MainForm
     ''' </summary>
     Public Shared Sub FileWrite(ByVal tmp As String)
         Dim logday As String = Format(Now, "yyyy-MM-dd")
-        Dim rpt_path As String
-        Dim rpt_log As Object = My.Application.Info.DirectoryPath & "\report"
-        rpt_path = CStr(rpt_log)
-        rpt_log = rpt_log & "\" & CStr(logday) & ".txt"
+        Dim rpt_path As String = My.Application.Info.DirectoryPath & "\report"
+        Dim rpt_log As String = rpt_path & "\" & logday & ".txt"
 
         Try
             Dim fs As FileStream
-            If Dir(CStr(rpt_log)) <> "" Then
-                fs = New FileStream(CStr(rpt_log), FileMode.Append)
+            If Dir(rpt_log) <> "" Then
+                fs = New FileStream(rpt_log, FileMode.Append)
             Else
-                Dim createPath As DirectoryInfo = New DirectoryInfo(CStr(rpt_path))
+                Dim createPath As DirectoryInfo = New DirectoryInfo(rpt_path)
                 If Not createPath.Exists Then
-                    MkDir(CStr(rpt_path))
+                    MkDir(rpt_path)
                 End If
-                fs = New FileStream(CStr(rpt_log), FileMode.CreateNew)
+                fs = New FileStream(rpt_log, FileMode.CreateNew)
             End If
             Dim m_streamWriter As StreamWriter = New StreamWriter(fs)
             m_streamWriter.WriteLine(tmp)
