@@ -56,9 +56,9 @@ Public Class MainForm
         doCount += 1
 
         ' The newest result is inserted at the top of the list.
-        ListBoxResult.Items.Insert(0, TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + tmp + "")
+        ListBoxResult.Items.Insert(0, TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + tmp)
 
-        FileWrite(TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + tmp + "")
+        FileWrite(TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + tmp)
 
         LabelRightCount.Text = CStr(rightCount)
         labelDoCount.Text = CStr(doCount)
@@ -166,7 +166,6 @@ Public Class MainForm
             Case CChar("0") To CChar("9"), CChar(ChrW(Keys.Back))
                 If InStr(1, TextBoxResult.Text, ".") > 0 Then
                     e.Handled = True
-                Else
                 End If
             Case CChar(ChrW(Keys.Enter))
                 Submit_Click(Submit, e)
@@ -305,14 +304,6 @@ Public Class MainForm
         Dim inipos As String = My.Application.Info.DirectoryPath & "\config.ini"
 
         Try
-
-            Dim myFile As System.IO.FileInfo
-            myFile = New System.IO.FileInfo(CStr(inipos))
-
-            If myFile.Exists Then
-
-            End If
-
             Dim res As Integer
 
             res = WritePrivateProfileString(profile, key, value, inipos)
@@ -389,7 +380,6 @@ Public Class MainForm
         If (timelimit > 0) And ((sec / 60) >= times) Then
             BNFinish_Click(BNFinish, e)
             MsgBox("时间到，停止做答")
-            Return
         End If
     End Sub
 
@@ -424,9 +414,8 @@ Public Class MainForm
         ' Guarded so the rate is not computed when no problem was done.
         If doCount > 0 Then FileWrite("正确率:" + Format(rightCount / doCount * 100, "0.##") + " %")
         FileWrite("用时:" + Format(h, "00") + ":" + Format(m, "00") + ":" + Format(s, "00"))
-        FileWrite("" + vbCr + "---------------------------------------")
+        FileWrite(vbCr + "---------------------------------------")
 
-        TimerTest.Stop()
         BNStart.Text = "开始"
         BNFinish.Enabled = False
         TextBoxResult.Enabled = False
