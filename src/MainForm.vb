@@ -68,7 +68,7 @@ Public Class MainForm
         ' The next problem is dealt before the end check, so a new one shows even after the last
         ' answer.
         genTest()
-        LabelMethod.Text = CStr(getMethodLabel(method))
+        LabelMethod.Text = getMethodLabel(method)
         TextBoxResult.Text = ""
         TextBoxResult.Focus()
 
@@ -125,7 +125,7 @@ Public Class MainForm
 
         options = ReadINI("profile", "optionMethod", "0,1,2,3")
         ' An empty item leaves its slot at 0 after ReDim, which means addition.
-        arrOption = options.Split(CChar(","))
+        arrOption = options.Split(","c)
 
         ReDim optionMethod(UBound(arrOption))
         For cnt = 0 To UBound(arrOption)
@@ -156,18 +156,18 @@ Public Class MainForm
         On Error Resume Next
         Dim c As Long
         c = UBound(a)
-        IsInit = IIf(Err.Number = 0, True, False)
+        IsInit = (Err.Number = 0)
     End Function
     Private Sub TextBoxResult_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxResult.KeyPress
         Dim keyascii As Char = e.KeyChar
         Select Case keyascii
             ' Only digits, Backspace and Enter get through, so a minus sign cannot be typed. This
             ' is why subtraction never asks for a negative result.
-            Case CChar("0") To CChar("9"), CChar(ChrW(Keys.Back))
+            Case "0"c To "9"c, ChrW(Keys.Back)
                 If InStr(1, TextBoxResult.Text, ".") > 0 Then
                     e.Handled = True
                 End If
-            Case CChar(ChrW(Keys.Enter))
+            Case ChrW(Keys.Enter)
                 Submit_Click(Submit, e)
                 TextBoxResult.Focus()
                 e.Handled = True
@@ -236,7 +236,7 @@ Public Class MainForm
                 End While
         End Select
 
-        LabelMethod.Text = CStr(getMethodLabel(method))
+        LabelMethod.Text = getMethodLabel(method)
         TextBoxResult.Text = ""
         TextBoxResult.Focus()
         r = Nothing
@@ -248,13 +248,13 @@ Public Class MainForm
     ''' </summary>
     Private Function rand(ByVal bit As Integer)
         If bit = 3 Then
-            rand = CInt(r.Next(999))
+            rand = r.Next(999)
         Else
             rand = r.Next(CInt(9 * 10 ^ bit)) + 10 ^ (bit)
         End If
     End Function
 
-    Private Function getMethodLabel(ByVal flag As Integer)
+    Private Function getMethodLabel(ByVal flag As Integer) As String
         Select Case flag
             Case 0
                 getMethodLabel = "＋"
