@@ -37,12 +37,11 @@ Public Class MainForm
         no1 = CInt(TextBoxNumber1.Text)
         no2 = CInt(TextBoxNumber2.Text)
 
-        Dim result, tmp As String
+        Dim tmp As String
         If TextBoxResult.Text <> "" Then
-            result = TextBoxResult.Text
             ' Division answers are compared against a truncated quotient. genTest makes the
             ' dividend a multiple of the divisor, so the quotient is exact.
-            If count(no1, no2, method) = CInt(result) Then
+            If count(no1, no2, method) = CInt(TextBoxResult.Text) Then
                 tmp = "√"
                 rightCount += 1
             Else
@@ -159,8 +158,7 @@ Public Class MainForm
         IsInit = (Err.Number = 0)
     End Function
     Private Sub TextBoxResult_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxResult.KeyPress
-        Dim keyascii As Char = e.KeyChar
-        Select Case keyascii
+        Select Case e.KeyChar
             ' Only digits, Backspace and Enter get through, so a minus sign cannot be typed. This
             ' is why subtraction never asks for a negative result.
             Case "0"c To "9"c, ChrW(Keys.Back)
@@ -197,8 +195,6 @@ Public Class MainForm
     ' Method:
     '0:+  1:-  2:*  3:/
     Sub genTest()
-        ' This local r hides the field for the pick below, but rand still draws from the field.
-        Dim r As New Random()
         'Get Options
         If Not IsInit(optionMethod) Then Return
 
@@ -239,7 +235,6 @@ Public Class MainForm
         LabelMethod.Text = getMethodLabel(method)
         TextBoxResult.Text = ""
         TextBoxResult.Focus()
-        r = Nothing
     End Sub
 
     ''' <summary>
@@ -324,9 +319,7 @@ Public Class MainForm
                 Dim infile As FileStream = File.Open(rpt_log, FileMode.Open)
                 Dim bits(infile.Length - 1) As Byte
                 infile.Read(bits, 0, CInt(infile.Length))
-                Dim enc As System.Text.Encoding
-                enc = System.Text.Encoding.Default
-                FileRead = enc.GetChars(bits)
+                FileRead = System.Text.Encoding.Default.GetChars(bits)
                 infile.Close()
             Else
                 Dim createPath As FileInfo = New FileInfo(rpt_log)
