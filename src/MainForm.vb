@@ -12,7 +12,7 @@ Public Class MainForm
     Dim r As New Random
     ''' <summary>
     ''' Operation code of the current problem: 0 add, 1 subtract, 2 multiply, 3 divide. The same
-    ''' codes are used by count and getMethodLabel.
+    ''' codes are used by calculate and getMethodLabel.
     ''' </summary>
     Dim method As Integer
     Dim sec As Integer = 0
@@ -37,27 +37,27 @@ Public Class MainForm
         no1 = CInt(TextBoxNumber1.Text)
         no2 = CInt(TextBoxNumber2.Text)
 
-        Dim tmp As String
+        Dim mark As String
         If TextBoxResult.Text <> "" Then
             ' Division answers are compared against a truncated quotient. genTest makes the
             ' dividend a multiple of the divisor, so the quotient is exact.
-            If count(no1, no2, method) = CInt(TextBoxResult.Text) Then
-                tmp = "√"
+            If calculate(no1, no2, method) = CInt(TextBoxResult.Text) Then
+                mark = "√"
                 rightCount += 1
             Else
-                tmp = "×"
+                mark = "×"
             End If
         Else
             ' An empty answer is still counted as done and marked "?".
-            tmp = "?"
+            mark = "?"
         End If
 
         doCount += 1
 
         ' The newest result is inserted at the top of the list.
-        ListBoxResult.Items.Insert(0, TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + tmp)
+        ListBoxResult.Items.Insert(0, TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + mark)
 
-        FileWrite(TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + tmp)
+        FileWrite(TextBoxNumber1.Text + getMethodLabel(method) + TextBoxNumber2.Text + "=" + TextBoxResult.Text + "     " + mark)
 
         LabelRightCount.Text = CStr(rightCount)
         labelDoCount.Text = CStr(doCount)
@@ -177,18 +177,18 @@ Public Class MainForm
     ''' <summary>
     ''' Unknown codes fall back to addition. Division truncates, e.g. 7 / 2 gives 3.
     ''' </summary>
-    Private Function count(ByVal no1 As Integer, ByVal no2 As Integer, ByVal flag As Integer)
+    Private Function calculate(ByVal no1 As Integer, ByVal no2 As Integer, ByVal flag As Integer)
         Select Case flag
             Case 0
-                count = no1 + no2
+                calculate = no1 + no2
             Case 1
-                count = no1 - no2
+                calculate = no1 - no2
             Case 2
-                count = no1 * no2
+                calculate = no1 * no2
             Case 3
-                count = Int(no1 / no2)
+                calculate = Int(no1 / no2)
             Case Else
-                count = no1 + no2
+                calculate = no1 + no2
         End Select
     End Function
 
@@ -317,9 +317,9 @@ Public Class MainForm
 
             If Dir(rpt_log) <> "" Then
                 Dim infile As FileStream = File.Open(rpt_log, FileMode.Open)
-                Dim bits(infile.Length - 1) As Byte
-                infile.Read(bits, 0, CInt(infile.Length))
-                FileRead = System.Text.Encoding.Default.GetChars(bits)
+                Dim bytes(infile.Length - 1) As Byte
+                infile.Read(bytes, 0, CInt(infile.Length))
+                FileRead = System.Text.Encoding.Default.GetChars(bytes)
                 infile.Close()
             Else
                 Dim createPath As FileInfo = New FileInfo(rpt_log)
@@ -336,7 +336,7 @@ Public Class MainForm
     ''' Appends one line to report\ under a file named by today's date (yyyy-MM-dd), so each day
     ''' gets its own file. The folder is created if needed.
     ''' </summary>
-    Public Shared Sub FileWrite(ByVal tmp As String)
+    Public Shared Sub FileWrite(ByVal line As String)
         Dim logday As String = Format(Now, "yyyy-MM-dd")
         Dim rpt_path As String = My.Application.Info.DirectoryPath & "\report"
         Dim rpt_log As String = rpt_path & "\" & logday & ".txt"
@@ -353,7 +353,7 @@ Public Class MainForm
                 fs = New FileStream(rpt_log, FileMode.CreateNew)
             End If
             Dim m_streamWriter As StreamWriter = New StreamWriter(fs)
-            m_streamWriter.WriteLine(tmp)
+            m_streamWriter.WriteLine(line)
             ' Closing the writer also closes fs.
             m_streamWriter.Close()
         Catch ex As Exception
